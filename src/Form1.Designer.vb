@@ -177,7 +177,7 @@ Partial Class Form1
 		Me.lnkPatternHelp.BackColor = System.Drawing.Color.Transparent
 		Me.lnkPatternHelp.Location = New System.Drawing.Point(99, 27)
 		Me.lnkPatternHelp.Name = "lnkPatternHelp"
-		Me.lnkPatternHelp.Size = New System.Drawing.Size(86, 12)
+		Me.lnkPatternHelp.Size = New System.Drawing.Size(86, 16)
 		Me.lnkPatternHelp.TabIndex = 3
 		Me.lnkPatternHelp.TabStop = True
 		Me.lnkPatternHelp.Text = "(More Info...)"
