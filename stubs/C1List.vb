@@ -151,13 +151,13 @@ Namespace Global.C1.Win.C1List
             Return item.Index
         End Function
 
-        ' With AllowSort, a click on a column caption sorts the rows by that column's text. The
-        ' sorter is dropped afterwards so that later rows keep the order they are added in.
+        ' With AllowSort, a click on a column caption sorts the rows by that column's text: setting
+        ' the sorter sorts. It is dropped afterwards so that later rows keep the order they are
+        ' added in.
         Protected Overrides Sub OnColumnClick(ByVal e As ColumnClickEventArgs)
             MyBase.OnColumnClick(e)
             If AllowSort Then
                 ListViewItemSorter = New CellComparer(e.Column)
-                Sort()
                 ListViewItemSorter = Nothing
             End If
         End Sub
