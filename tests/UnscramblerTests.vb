@@ -10,6 +10,8 @@ Public Class UnscramblerTests
     Implements IDisposable
 
     Private ReadOnly settingsPath As String = Path.Combine(Application.StartupPath, "settings.ini")
+    ' The test's own folder: the file dialog lists it, so what else lies in the temp folder plays no part.
+    Private ReadOnly folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
     Private ReadOnly dictionaries As New List(Of String)
     Private ReadOnly forms As New List(Of Form1)
     Private ReadOnly timers As New List(Of Timer)
@@ -22,13 +24,11 @@ Public Class UnscramblerTests
             f.Dispose()
         Next
         File.Delete(settingsPath)
-        For Each dictionary As String In dictionaries
-            File.Delete(dictionary)
-        Next
+        Directory.Delete(folder, True)
     End Sub
 
     Private Function WriteDictionary(ParamArray words() As String) As String
-        Dim dictionary As String = Path.GetTempFileName()
+        Dim dictionary As String = Path.Combine(folder, dictionaries.Count & ".txt")
         File.WriteAllLines(dictionary, words)
         dictionaries.Add(dictionary)
         Return dictionary
