@@ -88,13 +88,13 @@ Public Class Form1
 
                 For character As Integer = 0 To strWord.Length - 1
 
-                    ' True when the candidate uses this letter more often than the input supplies
-                    ' it. Example: "cat" from "ca?" has one 't' against none.
-                    If strWord.Replace(strWord.Chars(character), "").Length < (Word.Replace(strWord.Chars(character), "").Length - (WordLen - 1)) Then
+                    ' True when this position holds a copy of its letter beyond those the input
+                    ' supplies. Example: "cat" from "ca?" has one 't' against none.
+                    If strWord.Substring(0, character + 1).Replace(strWord.Chars(character), "").Length < (Word.Replace(strWord.Chars(character), "").Length - (Word.Length - character - 1)) Then
 
-                        ' Reject when the candidate needs this letter more times than there are
+                        ' Reject when the candidate lacks more copies of this letter than there are
                         ' blanks, or when the blanks are already used up.
-                        If strWord.Replace(strWord.Chars(character), "").Length < (Word.Replace("?", "").Length - (WordLen - 1)) OrElse i = -1 Then
+                        If strWord.Replace(strWord.Chars(character), "").Length < (Word.Replace(strWord.Chars(character), "").Replace("?", "").Length - (WordLen - 1)) OrElse i = -1 Then
                             Exception = True
                         Else
                             Index += 1

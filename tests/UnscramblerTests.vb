@@ -143,10 +143,10 @@ Public Class UnscramblerTests
 
     <Fact>
     Public Sub Blanks_EachQuestionMarkCoversOneLetterAndAThirdIsDropped()
-        Dim f As Form1 = Start("TRUE", "cat", "car", "cab", "cot", "dog", "cart")
+        Dim f As Form1 = Start("TRUE", "cat", "car", "cab", "cot", "dog", "cart", "caa")
 
-        AssertWords("cab car cat", Unscramble(f, "ca?"))
-        AssertWords("cab car cat cot", Unscramble(f, "c??"))
+        AssertWords("caa cab car cat", Unscramble(f, "ca?"))
+        AssertWords("caa cab car cat cot", Unscramble(f, "c??"))
 
         Dim third As New KeyPressEventArgs("?"c)
         Raise(f.ScrambledWord, "OnKeyPress", third)
