@@ -243,6 +243,9 @@ Public Class Form1
         Dim wordLine As String, nIndex As Integer, LoadScreen As New LoadProgress
         Dim dictInfo As New FileInfo(filePath)
 
+        ' Opened first, so a file that cannot be read leaves the loaded list and the window as they are.
+        Dim sr As New IO.StreamReader(filePath)
+
         DoUnscramble.Enabled = False
         Cursor = Cursors.WaitCursor
 
@@ -260,8 +263,6 @@ Public Class Form1
         LoadScreen.Show()
         LoadScreen.DictPath.Text = filePath
 
-
-        Dim sr As New IO.StreamReader(filePath)
 
         While sr.Peek > -1
             ' Trimmed and lowercased so keys match the lowercased input.
@@ -333,6 +334,7 @@ Public Class Form1
             End If
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -263,6 +263,20 @@ Public Class UnscramblerTests
         Dim restarted As Form1 = StartForm()
         Assert.Equal(picked, restarted.DictionaryPath.Text)
         AssertWords("cats scat tacs", Unscramble(restarted, "acts"))
+
+        ' A file that cannot be opened is reported, and the loaded list stays in use.
+        Dim locked As String = WriteDictionary("dog")
+        Using New FileStream(locked, FileMode.Open, FileAccess.ReadWrite, FileShare.None)
+            restarted.OpenFileDialog.FileName = locked
+            Dim seen As List(Of Form) = OnDialogs(Sub(dialog) Find(Of Button)(dialog, "Open").PerformClick(), Sub(dialog) dialog.Close())
+            restarted.menuOpenDictionary.PerformClick()
+            Assert.Equal(2, seen.Count)
+        End Using
+        Assert.True(restarted.DoUnscramble.Enabled)
+        Assert.Equal(Cursors.Default, restarted.Cursor)
+        Assert.Empty(Application.OpenForms.OfType(Of LoadProgress)())
+        Assert.Equal(picked, restarted.DictionaryPath.Text)
+        AssertWords("cats scat tacs", Unscramble(restarted, "acts"))
     End Sub
 
     <Fact>
