@@ -37,9 +37,13 @@ Public Class Form1
 
 		Dim path As String = GetDictionaryPath()
 		If File.Exists(path) Then
-			LoadWordList(path)
-			Me.DictionaryPath.Text = path
-			Me.DictionaryPath.ToolTipText = path
+			Try
+				LoadWordList(path)
+				Me.DictionaryPath.Text = path
+				Me.DictionaryPath.ToolTipText = path
+			Catch ex As Exception
+				MsgBox(ex.Message)
+			End Try
 		End If
 
 		Me.keepOnTop.Checked = GetKeepOnTopPreference()

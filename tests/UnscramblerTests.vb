@@ -105,6 +105,13 @@ Public Class UnscramblerTests
         Assert.False(f.TopMost)
         Assert.True(f.registerCode.Visible)
         Assert.Equal(6, f.ScrambledWord.MaxLength)
+
+        ' A dictionary that cannot be opened is reported, and the window starts without one.
+        Using New FileStream(dictionaries(0), FileMode.Open, FileAccess.ReadWrite, FileShare.None)
+            Dim seen As List(Of Form) = OnDialogs(Sub(dialog) dialog.Close())
+            Assert.Equal("", StartForm().DictionaryPath.Text)
+            Assert.Single(seen)
+        End Using
     End Sub
 
     <Fact>
