@@ -234,9 +234,9 @@ Public Class Form1
 
             End If
 
-            ' Simply rethrow any exceptions, for now.
+            ' Any error, such as a pattern that Like cannot read, is shown and the window goes on.
         Catch ex As Exception
-            Throw ex
+            MsgBox(ex.Message)
         Finally
             Me.Cursor = Cursors.Default
         End Try

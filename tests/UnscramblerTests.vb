@@ -186,6 +186,12 @@ Public Class UnscramblerTests
         f.txtPattern.Text = "[as]c*"
         AssertWords("acts scat", Unscramble(f, "tacs"))
 
+        ' A pattern that Like cannot read is reported, and the last results stay.
+        f.txtPattern.Text = "[as"
+        Dim seen As List(Of Form) = OnDialogs(Sub(dialog) dialog.Close())
+        AssertWords("acts scat", Unscramble(f, "tacs"))
+        Assert.Single(seen)
+
         Raise(f.lnkPatternHelp, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(f.lnkPatternHelp.Links(0)))
         Dim help As PatternHelp = Application.OpenForms.OfType(Of PatternHelp)().Single()
         Assert.True(help.Visible)
