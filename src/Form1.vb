@@ -64,10 +64,10 @@ Public Class Form1
 		' If the dictionary does not contain words of this length, then no words can exist, so do nothing.
 		If Word.Length - 1 > Me.WordList.GetUpperBound(0) OrElse Me.WordList(Word.Length - 1) Is Nothing Then Exit Function
 
-		Dim cnt, Index, i As Integer, strWord As String = "", Exception As Boolean, bNoBreak As Boolean = Word.IndexOf("?") = -1, limit As Integer
+		Dim cnt, blanksUsed, i As Integer, strWord As String = "", bRejected As Boolean, bNoBlanks As Boolean = Word.IndexOf("?") = -1, limit As Integer
 
 		' limit is the number of blanks: 1 for one '?', and 2 for two or more.
-		If Not bNoBreak Then
+		If Not bNoBlanks Then
 			If Word.IndexOf("?", Word.IndexOf("?") + 1) > -1 Then
 				limit = 2
 			Else
@@ -87,8 +87,8 @@ Public Class Form1
 
                 ' i = -1 means no blanks remain, so the next shortfall rejects the word. With no
                 ' '?' it starts there.
-                i = -If(bNoBreak, 1, 0)
-                Index = 0
+                i = -If(bNoBlanks, 1, 0)
+                blanksUsed = 0
 
                 For character As Integer = 0 To strWord.Length - 1
 
@@ -99,19 +99,19 @@ Public Class Form1
                         ' Reject when the candidate lacks more copies of this letter than there are
                         ' blanks, or when the blanks are already used up.
                         If strWord.Replace(strWord.Chars(character), "").Length < (Word.Replace(strWord.Chars(character), "").Replace("?", "").Length - (WordLen - 1)) OrElse i = -1 Then
-                            Exception = True
+                            bRejected = True
                         Else
-                            Index += 1
+                            blanksUsed += 1
                             ' Each short position uses one blank. Once limit is reached, any
                             ' further shortfall rejects the word.
-                            If Index = limit Then i = -1
+                            If blanksUsed = limit Then i = -1
                         End If
 
                     End If
 
                 Next
 
-                If Not Exception Then
+                If Not bRejected Then
 
                     If (Me.txtPattern.Text.Length = 0) OrElse CheckPlaceHolderLetters(strWord, Me.txtPattern.Text) Then
 
@@ -124,9 +124,9 @@ Public Class Form1
 
                 Else
 
-                    ' Exception is shared across candidates, so it is cleared after a rejection
+                    ' bRejected is shared across candidates, so it is cleared after a rejection
                     ' for the next word.
-                    Exception = False
+                    bRejected = False
 
                 End If
 
@@ -142,7 +142,7 @@ Public Class Form1
 
 
         ' The dictionary holds only words of two or more letters.
-        If Me.ScrambledWord.Text.Length < 2 Then Exit Sub 'This avoids a silent error at the DoUnscramble() function.
+        If Me.ScrambledWord.Text.Length < 2 Then Exit Sub 'This avoids a silent error at the LongUnScramble() function.
 
         Dim Words() As String, Word As String, i As Integer
         Try
