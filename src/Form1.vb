@@ -205,7 +205,7 @@ Public Class Form1
                     ResultList.Row = i
                     ' Padding to width 4 makes the sortable text order match numeric order: "   9"
                     ' sorts before "  12".
-                    ResultList.Columns(1).Text = String.Format("{0,4}", CInt(ResultList.Columns(1).Text).ToString)
+                    ResultList.Columns(1).Text = String.Format("{0,4}", CInt(ResultList.Columns(1).Text))
                 Next
 
             Else
@@ -326,9 +326,7 @@ Public Class Form1
 
         Try
 
-            Dim nDlgResult As DialogResult = OpenFileDialog.ShowDialog
-
-            If nDlgResult = DialogResult.OK Then
+            If OpenFileDialog.ShowDialog = DialogResult.OK Then
 
                 LoadWordList(OpenFileDialog.FileName)
                 SetDictionaryPath(OpenFileDialog.FileName)
@@ -553,7 +551,7 @@ Public Class Form1
         Try
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
                 ResultList.ClearSelected()
-                Dim p As Point = ResultList.PointToClient(New Point(Cursor.Position.X, Cursor.Position.Y))
+                Dim p As Point = ResultList.PointToClient(Cursor.Position)
                 ' IndexFromPoint is -1 below the last row; the resulting error is swallowed, so no
                 ' menu appears.
                 ResultList.SetSelected(ResultList.IndexFromPoint(p), True)
